@@ -1,0 +1,76 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+''' <summary>
+''' Starts the program through its own entry point, My.MyApplication.Main, and closes it again.
+''' Every start runs on one UI thread that the whole test run shares: My.Application and the
+''' forms' default instances (Main, frmAbout) belong to the thread that made them, and
+''' My.Settings saves itself when that thread's application shuts down. The settings are reset to
+''' their defaults before each start, then Prepare may set some as a previous run would have.
+''' </summary>
+Public NotInheritable Class App
+    Implements IDisposable
+
+    Private Shared ReadOnly Starts As New BlockingCollection(Of Action)
+    Private Shared ReadOnly Stopped As New AutoResetEvent(False)
+    Private Shared ReadOnly Loaded As New AutoResetEvent(False)
+    Private Shared UiThread As Thread
+    Private Shared Started As Main
+
+    Public ReadOnly Form As Main
+
+    Public Sub New(Optional ByVal Prepare As Action = Nothing)
+        If UiThread Is Nothing Then
+            UiThread = New Thread(AddressOf UiLoop) With {.IsBackground = True}
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.Start()
+        End If
+        Starts.Add(Sub()
+                       My.Settings.Reset()
+                       If Prepare IsNot Nothing Then Prepare()
+                   End Sub)
+        If Not Loaded.WaitOne(30000) Then Throw New TimeoutException("The main form did not load")
+        Form = Started
+    End Sub
+
+    Private Shared Sub UiLoop()
+        For Each Prepare As Action In Starts.GetConsumingEnumerable()
+            Prepare()
+            AddHandler Application.Idle, AddressOf WhenIdle
+            My.MyApplication.Main(New String() {})
+            Stopped.Set()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The message loop runs idle once the main form is shown; Form1_Load fills the constants list
+    ''' last of all.
+    ''' </summary>
+    Private Shared Sub WhenIdle(ByVal sender As Object, ByVal e As EventArgs)
+        Dim f As Main = Application.OpenForms.OfType(Of Main)().FirstOrDefault()
+        If f Is Nothing OrElse f.ListVariable.Items.Count = 0 Then Exit Sub
+        RemoveHandler Application.Idle, AddressOf WhenIdle
+        Started = f
+        Loaded.Set()
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread and waits for it.</summary>
+    Public Sub UI(ByVal Action As Action(Of Main))
+        Form.Invoke(Action, Form)
+    End Sub
+
+    Public Function UI(Of T)(ByVal Func As Func(Of Main, T)) As T
+        Return CType(Form.Invoke(Func, Form), T)
+    End Function
+
+    ''' <summary>Lets the UI thread work through what a click or a key has queued.</summary>
+    Public Shared Sub Wait(Optional ByVal Milliseconds As Integer = 300)
+        Thread.Sleep(Milliseconds)
+    End Sub
+
+    ''' <summary>Closes the program unless a test did, and waits until it has shut down.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Form.IsDisposed Then UI(Sub(f) f.Close())
+        If Not Stopped.WaitOne(30000) Then Throw New TimeoutException("The program did not shut down")
+    End Sub
+End Class
