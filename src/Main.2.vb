@@ -28,6 +28,7 @@ Partial Public Class Main
         gp.AddLine(rect.Left - 1, rect.Top + radius, rect.Left - 1, rect.Bottom - radius)
 
         gp.AddArc(rect.Left - 1, rect.Top - 1, radius, radius, 180, 90)
+        gp.CloseFigure()
 
         Return gp
 

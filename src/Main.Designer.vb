@@ -1230,7 +1230,7 @@ Partial Class Main
         Me.ButtonCal.TabIndex = 25
         'Main
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.SystemColors.Menu
         Me.ClientSize = New System.Drawing.Size(742, 433)
         Me.Controls.Add(Me.BorderRightDown)
