@@ -1,4 +1,5 @@
 Imports System.Collections.Concurrent
+Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
@@ -62,6 +63,14 @@ Public NotInheritable Class App
     Public Function UI(Of T)(ByVal Func As Func(Of Main, T)) As T
         Return CType(Form.Invoke(Func, Form), T)
     End Function
+
+    ''' <summary>
+    ''' Raises a control's event through its own On... method, as a click or a key does; call it on
+    ''' the UI thread.
+    ''' </summary>
+    Public Shared Sub Raise(ByVal Target As Control, ByVal Name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {e})
+    End Sub
 
     ''' <summary>Lets the UI thread work through what a click or a key has queued.</summary>
     Public Shared Sub Wait(Optional ByVal Milliseconds As Integer = 300)
