@@ -99,8 +99,8 @@ Partial Public Class Main
             ' adding a new one. The list keeps at most 10 entries by dropping the oldest.
             If CountEditNow = 0 Then
                 ListHis.Items.Add(TextBox1.Text)
-                CountEditNow = ListHis.Items.Count
                 If ListHis.Items.Count > 10 Then ListHis.Items.Remove(ListHis.Items(0))
+                CountEditNow = ListHis.Items.Count
             Else
                 ListHis.Items(CountEditNow - 1) = TextBox1.Text
             End If

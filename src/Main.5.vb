@@ -388,6 +388,8 @@ Partial Public Class Main
     Private Sub btnHisDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHisDel.Click
         Dim sls As Integer = ListHis.SelectedIndex
         ListHis.Items.Remove(ListHis.SelectedItem)
+        ' The entry being edited may have moved or gone, so the next result is added anew.
+        CountEditNow = 0
         ' Keeps the selection at the same position, or on the new last item when the last one was
         ' removed; an empty list gives -1.
         If ListHis.Items.Count <= sls Then

@@ -6,32 +6,39 @@ Imports System.Threading
 ''' Starts the program through its own entry point, My.MyApplication.Main, and closes it again.
 ''' Every start runs on one UI thread that the whole test run shares: My.Application and the
 ''' forms' default instances (Main, frmAbout) belong to the thread that made them, and
-''' My.Settings saves itself when that thread's application shuts down. The settings are reset to
-''' their defaults before each start, then Prepare may set some as a previous run would have.
+''' My.Settings saves itself when that thread's application shuts down. A fresh start resets the
+''' settings to their defaults, then Prepare may set some as a previous run would have; a start
+''' that is not fresh reads what the last run saved.
 ''' </summary>
 Public NotInheritable Class App
     Implements IDisposable
 
     Private Shared ReadOnly Starts As New BlockingCollection(Of Action)
-    Private Shared ReadOnly Stopped As New AutoResetEvent(False)
+    Private Shared ReadOnly Stopped As New ManualResetEvent(False)
     Private Shared ReadOnly Loaded As New AutoResetEvent(False)
     Private Shared UiThread As Thread
     Private Shared Started As Main
 
     Public ReadOnly Form As Main
 
-    Public Sub New(Optional ByVal Prepare As Action = Nothing)
+    Public Sub New(Optional ByVal Prepare As Action = Nothing, Optional ByVal Fresh As Boolean = True)
         If UiThread Is Nothing Then
             UiThread = New Thread(AddressOf UiLoop) With {.IsBackground = True}
             UiThread.SetApartmentState(ApartmentState.STA)
             UiThread.Start()
         End If
+        Stopped.Reset()
         Starts.Add(Sub()
-                       My.Settings.Reset()
+                       If Fresh Then My.Settings.Reset() Else My.Settings.Reload()
                        If Prepare IsNot Nothing Then Prepare()
                    End Sub)
         If Not Loaded.WaitOne(30000) Then Throw New TimeoutException("The main form did not load")
         Form = Started
+        ' SendKeys types into the window that the window manager has made active.
+        For i = 1 To 100
+            If UI(Function(f) Form.ActiveForm Is f) Then Exit For
+            Wait(50)
+        Next
     End Sub
 
     Private Shared Sub UiLoop()
@@ -68,8 +75,8 @@ Public NotInheritable Class App
     ''' Raises a control's event through its own On... method, as a click or a key does; call it on
     ''' the UI thread.
     ''' </summary>
-    Public Shared Sub Raise(ByVal Target As Control, ByVal Name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {e})
+    Public Shared Sub Raise(ByVal Target As Object, ByVal Name As String, ByVal e As EventArgs)
+        Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {e})
     End Sub
 
     ''' <summary>Lets the UI thread work through what a click or a key has queued.</summary>
@@ -77,9 +84,14 @@ Public NotInheritable Class App
         Thread.Sleep(Milliseconds)
     End Sub
 
-    ''' <summary>Closes the program unless a test did, and waits until it has shut down.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Form.IsDisposed Then UI(Sub(f) f.Close())
+    ''' <summary>Waits until the program has shut down.</summary>
+    Public Sub WaitForExit()
         If Not Stopped.WaitOne(30000) Then Throw New TimeoutException("The program did not shut down")
+    End Sub
+
+    ''' <summary>Closes the program unless a test did.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Stopped.WaitOne(0) Then UI(Sub(f) f.Close())
+        WaitForExit()
     End Sub
 End Class
