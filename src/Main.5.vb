@@ -154,6 +154,7 @@ Partial Public Class Main
     Private Sub Button39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
         Dim a As Integer = ListFormula.SelectedIndex
         ListFormula.Items.Remove(ListFormula.SelectedItem)
+        SaveFormula()
         ' An emptied list has no item to select, so the method exits here.
         If a <= 0 And ListFormula.Items.Count = 0 Then
             Exit Sub
@@ -163,7 +164,6 @@ Partial Public Class Main
         Else : ListFormula.SelectedIndex = a - 1
         End If
         TextBox1.Focus()
-        SaveFormula()
     End Sub
     Private Sub SaveFormula()
         Formulax = ""

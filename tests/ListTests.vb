@@ -1,5 +1,6 @@
 Public Class ListTests
     Private Shared ReadOnly Click As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+    Private Shared ReadOnly DoubleClick As New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)
 
     ''' <summary>Types the expression and clicks the = button.</summary>
     Private Shared Sub Calc(ByVal f As Main, ByVal Expression As String)
@@ -50,6 +51,51 @@ Public Class ListTests
                        Assert.Equal("2*2|3*2|4*2|5*2|6*2|7*2|8*2|9*2|10*2+1|3*2+1", Items(f.ListHis))
                        App.Raise(f.ButtonHis, "OnClick", EventArgs.Empty)
                        Assert.Equal(0, f.ListHis.SelectedIndex)
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FormulaListAddsDeletesInsertsAndIsKept()
+        Using app As New App(Sub() My.Settings.Formulax = "1+1|")
+            app.UI(Sub(f)
+                       Assert.Equal("1+1", Items(f.ListFormula))
+                       App.Raise(f.btnFormula, "OnClick", EventArgs.Empty)
+                       Assert.Equal(384, f.Width)
+                       Assert.Equal(233, f.KeyBoxFormula.Left)
+                       f.TextBox1.Text = "2*3"
+                       f.Button38.PerformClick()
+                       f.Button38.PerformClick()
+                       Assert.Equal("1+1|2*3|", My.Settings.Formulax)
+                       f.ListFormula.SelectedIndex = 0
+                       f.Button39.PerformClick()
+                       Assert.Equal("2*3|", My.Settings.Formulax)
+                       f.TextBox1.Text = ""
+                       f.TextBox1.AppendText("1+")
+                       App.Raise(f.ListFormula, "OnMouseDoubleClick", DoubleClick)
+                       Assert.Equal("1+2*3", f.TextBox1.Text)
+                       f.Button39.PerformClick()
+                       Assert.Equal("", My.Settings.Formulax)
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConstantsFillTheListAndInsertTheirValue()
+        Using app As New App()
+            app.UI(Sub(f)
+                       App.Raise(f.btnVariable, "OnClick", EventArgs.Empty)
+                       Assert.Equal(233, f.KeyBoxConst.Left)
+                       f.Button34.PerformClick()
+                       Assert.Equal(3, f.ListVariable.Items.Count)
+                       f.Button41.PerformClick()
+                       Assert.Equal(8, f.ListVariable.Items.Count)
+                       f.Button42.PerformClick()
+                       Assert.Equal(16, f.ListVariable.Items.Count)
+                       f.TextBox1.AppendText("2*")
+                       f.ListVariable.SelectedIndex = 1
+                       App.Raise(f.ListVariable, "OnMouseDoubleClick", DoubleClick)
+                       Assert.Equal("2*9.80665", f.TextBox1.Text)
                    End Sub)
         End Using
     End Sub
