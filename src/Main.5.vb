@@ -76,7 +76,7 @@ Partial Public Class Main
             ' The slot index comes from the last character of the button's name, so "ButtonSave3"
             ' gives 3 - 1 = 2; renaming a button to end in anything but its digit changes which
             ' slot it uses.
-            Memory(Val(Strings.Right(sender.name, 1)) - 1) = Replace(TextAnswer.Text, "=", "")
+            Memory(Val(Strings.Right(sender.name, 1)) - 1) = Val(Replace(TextAnswer.Text, "=", ""))
             Select Case Val(Strings.Right(sender.name, 1)) - 1
                 Case 0
                     ' Val reads the answer after "=" is removed, so "=12.5" stores 12.5; text with
