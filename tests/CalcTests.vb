@@ -14,7 +14,7 @@ Public Class CalcTests
             app.UI(Sub(f)
                        f.TextBox1.Text = "7*6"
                        f.TextBox1.Focus()
-                       SendKeys.Send("{ENTER}")
+                       System.Windows.Forms.SendKeys.Send("{ENTER}")
                    End Sub)
             App.Wait()
             Assert.Equal("=42", app.UI(Function(f) f.TextAnswer.Text))
