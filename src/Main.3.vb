@@ -146,6 +146,7 @@ Partial Public Class Main
         Memory(4) = My.Settings.M4
         IfTipHelp = My.Settings.IfTipHelp
         frmAbout.CheckTip.Checked = IfTipHelp
+        IfAutoCopy = My.Settings.IfAutoCopy
         IfAutoHide2 = My.Settings.IfAutoHide
         frmAbout.CheckAutoHide.Checked = IfAutoHide2
         ListFormula.Items.Clear()
