@@ -321,7 +321,7 @@ Partial Public Class Main
             ' An empty list still gets one row of height.
             If ListHis.Items.Count = 0 Then '如果没有内容
                 intItemCountHeight = ListHis.ItemHeight
-            Else : ListHis.SelectedIndex = 0 '定位到第一行
+            Else
                 btnHisDel.Top = 5
             End If
             ListHisBox.Height = 0
@@ -334,6 +334,9 @@ Partial Public Class Main
             Next
             ' For example 4 items with ItemHeight 15 give 4 * 15 + 8 = 68.
             ListHisBox.Height = intItemCountHeight + 8 '隐藏滚动条
+            ' The first row is selected once the list has its height: Mono's ListBox scrolls past
+            ' its last item when a row is selected while it shows none.
+            If ListHis.Items.Count > 0 Then ListHis.SelectedIndex = 0 '定位到第一行
             Exit Sub
         End If
         IfHisListVisible = False
