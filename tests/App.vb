@@ -36,7 +36,7 @@ Public NotInheritable Class App
         Form = Started
         ' SendKeys types into the window that the window manager has made active.
         For i = 1 To 100
-            If UI(Function(f) Form.ActiveForm Is f) Then Exit For
+            If UI(Function(f) System.Windows.Forms.Form.ActiveForm Is f) Then Exit For
             Wait(50)
         Next
     End Sub
@@ -77,6 +77,15 @@ Public NotInheritable Class App
     ''' </summary>
     Public Shared Sub Raise(ByVal Target As Object, ByVal Name As String, ByVal e As EventArgs)
         Target.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {e})
+    End Sub
+
+    ''' <summary>A left click, for the mouse handlers.</summary>
+    Public Shared ReadOnly Click As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+
+    ''' <summary>Types the expression and clicks the = button; call it on the UI thread.</summary>
+    Public Shared Sub Calc(ByVal f As Main, ByVal Expression As String)
+        f.TextBox1.Text = Expression
+        Raise(f.ButtonCal, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>Lets the UI thread work through what a click or a key has queued.</summary>

@@ -2,8 +2,7 @@ Public Class CalcTests
     ''' <summary>Types the expression, clicks the = button and returns the answer line.</summary>
     Private Shared Function Calc(ByVal app As App, ByVal Expression As String) As String
         Return app.UI(Function(f)
-                          f.TextBox1.Text = Expression
-                          App.Raise(f.ButtonCal, "OnClick", EventArgs.Empty)
+                          App.Calc(f, Expression)
                           Return f.TextAnswer.Text
                       End Function)
     End Function

@@ -45,8 +45,7 @@ Public Class KeypadTests
     Public Sub CopyPutsTheNumberOnTheClipboardAndThenRestoresTheAnswer()
         Using app As New App(Sub() My.Settings.IfAutoCopy = True)
             app.UI(Sub(f)
-                       f.TextBox1.Text = "6*7"
-                       App.Raise(f.ButtonCal, "OnClick", EventArgs.Empty)
+                       App.Calc(f, "6*7")
                        Assert.Equal("42", Clipboard.GetText())
                        Assert.Equal("42→复制成功", f.TextAnswer.Text)
                    End Sub)
@@ -54,7 +53,7 @@ Public Class KeypadTests
             app.UI(Sub(f)
                        Assert.Equal("=42", f.TextAnswer.Text)
                        Clipboard.SetText("x")
-                       App.Raise(f.CopyAnswer, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                       App.Raise(f.CopyAnswer, "OnMouseDown", App.Click)
                        Assert.Equal("42", Clipboard.GetText())
                        Assert.Equal("42→复制成功", f.TextAnswer.Text)
                    End Sub)

@@ -1,26 +1,19 @@
 Public Class PanelTests
-    Private Shared ReadOnly Click As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
-
-    ''' <summary>Types the expression and clicks the = button.</summary>
-    Private Shared Sub Calc(ByVal f As Main, ByVal Expression As String)
-        f.TextBox1.Text = Expression
-        App.Raise(f.ButtonCal, "OnClick", EventArgs.Empty)
-    End Sub
 
     <Fact>
     Public Sub MemoryPanelStoresReadsAndClearsTheSlots()
         Using app As New App()
             app.UI(Sub(f)
-                       App.Raise(f.btnMemory, "OnMouseDown", Click)
+                       App.Raise(f.btnMemory, "OnMouseDown", App.Click)
                        Assert.True(f.KeyBoxMemory.Visible)
                        Assert.Equal(280, f.Height)
                        Assert.True(My.Settings.IfMemoryVisible)
 
-                       Calc(f, "6*7")
+                       App.Calc(f, "6*7")
                        f.btnMSaveto.PerformClick()
                        f.ButtonSave2.PerformClick()
                        Assert.Equal(42.0, My.Settings.M1)
-                       Calc(f, "2+")
+                       App.Calc(f, "2+")
                        f.btnMSaveto.PerformClick()
                        f.ButtonSave3.PerformClick()
                        Assert.Equal(0.0, My.Settings.M2)
@@ -28,15 +21,15 @@ Public Class PanelTests
                        f.TextBox1.Text = ""
                        f.ButtonSave2.PerformClick()
                        Assert.Equal("B", f.TextBox1.Text)
-                       Calc(f, "B+1")
+                       App.Calc(f, "B+1")
                        Assert.Equal("=43", f.TextAnswer.Text)
 
                        f.ButtonClearM.PerformClick()
                        Assert.Equal(0.0, My.Settings.M1)
-                       Calc(f, "B+1")
+                       App.Calc(f, "B+1")
                        Assert.Equal("=1", f.TextAnswer.Text)
 
-                       App.Raise(f.btnMemory, "OnMouseDown", Click)
+                       App.Raise(f.btnMemory, "OnMouseDown", App.Click)
                        Assert.False(f.KeyBoxMemory.Visible)
                        Assert.Equal(238, f.Height)
                        Assert.False(My.Settings.IfMemoryVisible)

@@ -37,9 +37,9 @@ Public Class WindowTests
                        App.Raise(f.ButtonMini, "OnClick", EventArgs.Empty)
                        Assert.Equal(Screen.PrimaryScreen.WorkingArea.Width - f.Width, f.Left)
                        Assert.Equal(Screen.PrimaryScreen.WorkingArea.Height - f.Height, f.Top)
-                       App.Raise(f.Tray, "OnMouseClick", Mouse(1, 0, 0))
+                       App.Raise(f.Tray, "OnMouseClick", App.Click)
                        Assert.False(f.Visible)
-                       App.Raise(f.Tray, "OnMouseClick", Mouse(1, 0, 0))
+                       App.Raise(f.Tray, "OnMouseClick", App.Click)
                        Assert.True(f.Visible)
                    End Sub)
         End Using
