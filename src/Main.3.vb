@@ -146,7 +146,6 @@ Partial Public Class Main
         Memory(4) = My.Settings.M4
         IfTipHelp = My.Settings.IfTipHelp
         frmAbout.CheckTip.Checked = IfTipHelp
-        IfAutoCopy = My.Settings.IfAutoCopy
         IfAutoHide2 = My.Settings.IfAutoHide
         frmAbout.CheckAutoHide.Checked = IfAutoHide2
         ListFormula.Items.Clear()
@@ -223,6 +222,7 @@ Partial Public Class Main
         ' This runs a back step and a calculation once, then clears the answer so no result shows
         ' at start.
         TestKeys()
+        IfAutoCopy = My.Settings.IfAutoCopy
         Button42_Click(New Object, New EventArgs)
     End Sub
 

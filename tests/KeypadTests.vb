@@ -43,8 +43,15 @@ Public Class KeypadTests
 
     <Fact>
     Public Sub CopyPutsTheNumberOnTheClipboardAndThenRestoresTheAnswer()
-        Using app As New App(Sub() My.Settings.IfAutoCopy = True)
+        Using app As New App(Sub()
+                                 My.Settings.IfAutoCopy = True
+                                 Clipboard.SetText("hello")
+                             End Sub)
+            ' The start leaves the clipboard and the answer line alone.
+            App.Wait(2000)
             app.UI(Sub(f)
+                       Assert.Equal("hello", Clipboard.GetText())
+                       Assert.Equal("", f.TextAnswer.Text)
                        App.Calc(f, "6*7")
                        Assert.Equal("42", Clipboard.GetText())
                        Assert.Equal("42→复制成功", f.TextAnswer.Text)
