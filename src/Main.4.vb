@@ -251,8 +251,8 @@ Partial Public Class Main
             niu = Replace(niu, "rnd", " " & Rnd() & " ", 1, 1)
         Loop
         ' Each pass takes the first ! and collects the digits just before it. It then replaces
-        ' every identical "n!" with its factorial, so "3+4!*4!" becomes "3+24*24". A ! with no
-        ' digit before it counts as 0! and becomes 1.
+        ' that "n!" alone with its factorial, so "1!+11!" becomes "1+11!" and then "1+39916800".
+        ' A ! with no digit before it counts as 0! and becomes 1.
         Do While InStr(niu, "!") <> 0
             Dim a As Long = InStr(niu, "!")
             If a = 0 Then Exit Sub
@@ -279,7 +279,7 @@ Partial Public Class Main
                     Exit Sub
                 End If
             Next
-            niu = niu.Replace(c & "!", CStr(d))
+            niu = Strings.Left(niu, a - 1 - Len(c)) & CStr(d) & Mid(niu, a + 1)
         Loop
         ' Ans must be replaced before A, or the A in Ans would become Memory(0). Replace is
         ' case-sensitive, so the lowercase forms are handled on their own. Numbers inserted
@@ -287,10 +287,11 @@ Partial Public Class Main
         ' alone.
         niu = niu.Replace("Ans", CStr(LastAnswer))
         ' Str always uses a period as the decimal separator and puts a leading space before
-        ' non-negative values.
-        niu = niu.Replace("A", Str(Memory(0)))
+        ' non-negative values. An A or C before a lowercase letter begins a function such as Abs
+        ' or Cos, and stays.
+        niu = System.Text.RegularExpressions.Regex.Replace(niu, "A(?![a-z])", Str(Memory(0)))
         niu = niu.Replace("B", Str(Memory(1)))
-        niu = niu.Replace("C", Str(Memory(2)))
+        niu = System.Text.RegularExpressions.Regex.Replace(niu, "C(?![a-z])", Str(Memory(2)))
         niu = niu.Replace("X", Str(Memory(3)))
         niu = niu.Replace("Y", Str(Memory(4)))
         ' 50% becomes 50/100, which is 0.5.

@@ -42,12 +42,14 @@ Public Class CalcTests
                                  My.Settings.M4 = -5
                              End Sub)
             Assert.Equal("=120", Calc(app, "5!"))
+            Assert.Equal("=39916801", Calc(app, "1!+11!"))
             Assert.Equal("=1", Calc(app, "sin(90D)"))
             Assert.Equal("=0.5", Calc(app, "50%"))
             Assert.Equal("=" & CStr(Math.PI), Calc(app, "pi"))
             Assert.Equal("=1", Calc(app, "ln(e)"))
             Assert.Equal("=5", Calc(app, "A+B+C+X+Y"))
             Assert.Equal("=10", Calc(app, "Ans*2"))
+            Assert.Equal("=7", Calc(app, "Abs(-3)+Cos(0)+C"))
         End Using
     End Sub
 End Class
