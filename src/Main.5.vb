@@ -183,7 +183,7 @@ Partial Public Class Main
         My.Settings.Historyx = Historyx
     End Sub
     Private Sub ListFormula_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListFormula.MouseDoubleClick
-        TextBox1.Paste(ListFormula.SelectedItem.ToString)
+        If ListFormula.SelectedItem IsNot Nothing Then TextBox1.Paste(ListFormula.SelectedItem.ToString)
         TextBox1.Focus()
     End Sub
     Private Sub ListFormula_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListFormula.MouseUp

@@ -73,6 +73,8 @@ Public Class ListTests
                        Assert.Equal("1+2*3", f.TextBox1.Text)
                        f.Button39.PerformClick()
                        Assert.Equal("", My.Settings.Formulax)
+                       App.Raise(f.ListFormula, "OnMouseDoubleClick", DoubleClick)
+                       Assert.Equal("1+2*3", f.TextBox1.Text)
                    End Sub)
         End Using
     End Sub
