@@ -6,7 +6,7 @@ Public Class ButtonNIU
     Dim isMouseState As Integer = 0
     Dim TBitmap(2) As Bitmap
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ButtonNIU_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TBitmap(0) = My.Resources.Res.b1
         TBitmap(1) = My.Resources.Res.b1
         TBitmap(2) = My.Resources.Res.b1

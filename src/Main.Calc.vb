@@ -30,7 +30,7 @@ Partial Public Class Main
                 b = (HeightNormal + HeightMBox * -CShort(IfMBoxVisible) - Me.Height) / 5
             Case 3
                 My.Settings.MainStatus = 3
-                a = (WidthScince - Me.Width) / 5
+                a = (WidthScience - Me.Width) / 5
                 b = (HeightNormal + HeightMBox * -CShort(IfMBoxVisible) - Me.Height) / 5
         End Select
         ' Five equal steps animate the change, for example from width 250 to 400 in steps of 30.
@@ -48,11 +48,11 @@ Partial Public Class Main
             Me.Height = HeightNormal + HeightMBox * -CShort(IfMBoxVisible)
         End If
         If CalcMode = 3 Then
-            Me.Width = WidthScince
+            Me.Width = WidthScience
         Else
             Me.Width = WidthNormal
         End If
-        ChageAnswerSize()
+        ChangeAnswerSize()
         Paint2(Me, 3, 0)
     End Sub
 
@@ -61,8 +61,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub Calc()
-        ' Verity must run first because only niu is evaluated, not the box text.
-        Verity()
+        ' Verify must run first because only niu is evaluated, not the box text.
+        Verify()
         Dim a As Boolean
         Dim b As Double = ExpressionsEvaluate(niu)
         Dim c As Int32
@@ -83,7 +83,7 @@ Partial Public Class Main
         End If
         If IfAutoCopy Then CopyMyAnswer()
         CopyAnswer.BackColor = Color.FromArgb(255, 128, 255, 255)
-        ChageAnswerSize()
+        ChangeAnswerSize()
         TextBox1.Focus()
         ' Failed results and empty or duplicate expressions are not added to the history.
         If TextAnswer.Text = "=Error" Then
@@ -107,7 +107,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub ChageAnswerSize()
+    Private Sub ChangeAnswerSize()
         Dim a As Int32
         If Len(TextAnswer.Text) > 0 Then
             ' The font size is the label width per character, capped at 12. A 120-pixel label with
@@ -135,7 +135,7 @@ Partial Public Class Main
         sender.backgroundimage = ButtonBitmap(2)
     End Sub
 
-    Private Sub Button0_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    Private Sub ButtonFunc_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         Button22.MouseLeave, Button24.MouseLeave, Button25.MouseLeave, Button27.MouseLeave, Button29.MouseLeave, _
         Button30.MouseLeave, Button33.MouseLeave, Button35.MouseLeave, Button36.MouseLeave, Button20.MouseLeave, _
         Button31.MouseLeave, Button26.MouseLeave, Button21.MouseLeave, Button16.MouseLeave, Button19.MouseLeave
@@ -206,7 +206,7 @@ Partial Public Class Main
         SendKeys.Send(sender.tag)
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    Private Sub ButtonPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         Button13.Click, Button12.Click, Button11.Click, Button10.Click, ButtonS1.Click, Buttonkr.Click, _
         Buttonkl.Click, Button32.Click
         TextBox1.Focus()
@@ -237,7 +237,7 @@ Partial Public Class Main
     ''' Builds niu from TextBox1.Text in a form the script control can evaluate. On Error Resume
     ''' Next lets any failing step fall through to the next statement.
     ''' </summary>
-    Private Sub Verity()
+    Private Sub Verify()
         On Error Resume Next
         niu = TextBox1.Text
         Randomize()

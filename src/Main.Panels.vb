@@ -20,7 +20,7 @@ Partial Public Class Main
 
     'Memory:可以写入数据，也可以读取数据，但不能按加减乘除
 
-    Private Sub btnCalcFact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMSaveto.Click
+    Private Sub btnMSaveto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMSaveto.Click
         ' Toggles the memory buttons between read and write mode.
         IfIsReadNotSave = Not IfIsReadNotSave
         DetectM()
@@ -371,15 +371,15 @@ Partial Public Class Main
         ' This finds the row under the pointer, e.g. Y = 37 with ItemHeight 15 gives Int(2.47) =
         ' 2; below the last row it is clamped to the last item, and an empty list gives -1, which
         ' clears the selection.
-        Dim iii As Integer = Int(e.Y / sender.ItemHeight)  '计算item下标
-        If iii >= sender.Items.Count Then
-            iii = sender.Items.Count - 1
+        Dim intItemIndex As Integer = Int(e.Y / sender.ItemHeight)  '计算item下标
+        If intItemIndex >= sender.Items.Count Then
+            intItemIndex = sender.Items.Count - 1
         End If
-        sender.SelectedIndex = iii
-        If iii > 0 Then
+        sender.SelectedIndex = intItemIndex
+        If intItemIndex > 0 Then
             ' The delete button is kept level with the hovered row, 5 pixels down to match the
             ' first row.
-            btnHisDel.Top = ListHis.ItemHeight * iii + 5
+            btnHisDel.Top = ListHis.ItemHeight * intItemIndex + 5
         Else
             btnHisDel.Top = 5
         End If
@@ -389,17 +389,17 @@ Partial Public Class Main
     End Sub
 
     Private Sub btnHisDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHisDel.Click
-        Dim sls As Integer = ListHis.SelectedIndex
+        Dim intSelectedIndex As Integer = ListHis.SelectedIndex
         ListHis.Items.Remove(ListHis.SelectedItem)
         ' The entry being edited may have moved or gone, so the next result is added anew.
         CountEditNow = 0
         ' Keeps the selection at the same position, or on the new last item when the last one was
         ' removed; an empty list gives -1.
-        If ListHis.Items.Count <= sls Then
-            sls = ListHis.Items.Count - 1
+        If ListHis.Items.Count <= intSelectedIndex Then
+            intSelectedIndex = ListHis.Items.Count - 1
         End If
 
-        ListHis.SelectedIndex = sls
+        ListHis.SelectedIndex = intSelectedIndex
         If ListHis.Items.Count > 0 Then
             ' The panel shrinks by one row, except when the list becomes empty, so one empty row
             ' stays shown.

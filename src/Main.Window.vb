@@ -1,7 +1,7 @@
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DealPics()
         LoadPics()
         ButtonClose.Pic0 = My.Resources.Res.End0
@@ -253,7 +253,7 @@ Partial Public Class Main
         TextBox1.Focus()
     End Sub
 
-    Private Sub Form1_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
+    Private Sub Main_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         ' A window fully inside the screen is undocked first. The snap checks below run after
         ' this, so they win when the window is close to an edge.
         If Me.Top > -10 And Me.Left > -10 And Me.Left < PlatWidth - Me.Width Then
@@ -315,7 +315,7 @@ Partial Public Class Main
             Calc()
         End If
     End Sub
-    Private Sub TextBox2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextAnswer.KeyDown
+    Private Sub TextAnswer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextAnswer.KeyDown
         TextBox1.Focus()
     End Sub
 
@@ -577,7 +577,7 @@ Partial Public Class Main
             End If
         Next
         TextAnswer.Text = StrReverse(solution)
-        ChageAnswerSize()
+        ChangeAnswerSize()
 
         Dim Kh1 As Integer = 0
         Dim Kh2 As Integer = 0
@@ -618,7 +618,7 @@ Partial Public Class Main
         CalcMode = 2
         ChangeSizeByMode()
     End Sub
-    Private Sub ViewScince_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ViewScience_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         CalcLastMode = CalcMode
         CalcMode = 3
         ChangeSizeByMode()

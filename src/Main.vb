@@ -56,7 +56,7 @@ Partial Public Class Main
     ''' <summary>
     ''' The scientific width is 145 larger than the normal width (384 - 239).
     ''' </summary>
-    Private WidthScince As Integer = 384
+    Private WidthScience As Integer = 384
     Private WidthNormal As Integer = 239
     Private WidthKeyMain As Integer = 233
     Private WidthTool As Integer = 170

@@ -51,7 +51,7 @@ Public NotInheritable Class App
     End Sub
 
     ''' <summary>
-    ''' The message loop runs idle once the main form is shown; Form1_Load fills the constants list
+    ''' The message loop runs idle once the main form is shown; Main_Load fills the constants list
     ''' last of all.
     ''' </summary>
     Private Shared Sub WhenIdle(ByVal sender As Object, ByVal e As EventArgs)

@@ -33,7 +33,7 @@ Public Class CalcTests
     End Sub
 
     <Fact>
-    Public Sub VeritySubstitutesBeforeEvaluating()
+    Public Sub VerifySubstitutesBeforeEvaluating()
         Using app As New App(Sub()
                                  My.Settings.M0 = 1
                                  My.Settings.M1 = 2
