@@ -87,7 +87,7 @@ Public Class ButtonNIU
                 ' Overlay alpha is (255 - a) scaled by the pixel's own alpha; with a = 127 and
                 ' pixel alpha 255 it is 128. TBitmap(0) must cover the control's size, or GetPixel
                 ' throws.
-                Using p2 As New Pen(Color.FromArgb(CInt((255 - a) * (TBitmap(0).GetPixel(j2, i2).A / 255)), TBitmap(0).GetPixel(j2, i2).R, TBitmap(0).GetPixel(j2, i2).G, TBitmap(0).GetPixel(j2, i2).B))
+                Using p2 As New Pen(Color.FromArgb((255 - a) * (TBitmap(0).GetPixel(j2, i2).A / 255), TBitmap(0).GetPixel(j2, i2).R, TBitmap(0).GetPixel(j2, i2).G, TBitmap(0).GetPixel(j2, i2).B))
                     g2.DrawLine(p2, New Point(j2, i2), New Point(j2, i2 + 1))
                 End Using
             Next

@@ -25,19 +25,19 @@ Partial Public Class Main
             Case 2
                 My.Settings.MainStatus = 2
                 a = (WidthNormal - Me.Width) / 5
-                ' -CShort(True) is 1 and -CShort(False) is 0, so HeightMBox is added only while
+                ' -True is 1 and -False is 0, so HeightMBox is added only while
                 ' the memory box is shown.
-                b = (HeightNormal + HeightMBox * -CShort(IfMBoxVisible) - Me.Height) / 5
+                b = (HeightNormal + HeightMBox * -IfMBoxVisible - Me.Height) / 5
             Case 3
                 My.Settings.MainStatus = 3
                 a = (WidthScience - Me.Width) / 5
-                b = (HeightNormal + HeightMBox * -CShort(IfMBoxVisible) - Me.Height) / 5
+                b = (HeightNormal + HeightMBox * -IfMBoxVisible - Me.Height) / 5
         End Select
         ' Five equal steps animate the change, for example from width 250 to 400 in steps of 30.
-        ' CInt rounding can leave the size slightly off, so the exact target is set afterwards.
+        ' Rounding can leave the size slightly off, so the exact target is set afterwards.
         For c = 1 To 5
-            Me.Height = CInt(Me.Height + b)
-            Me.Width = CInt(Me.Width + a)
+            Me.Height = Me.Height + b
+            Me.Width = Me.Width + a
         Next
         If Not KeyBox.Visible Then KeyBox.Visible = True
         If Not PanelTool.Visible Then PanelTool.Visible = True
@@ -45,7 +45,7 @@ Partial Public Class Main
         If CalcMode = 1 Then
             Me.Height = HeightMini
         Else
-            Me.Height = HeightNormal + HeightMBox * -CShort(IfMBoxVisible)
+            Me.Height = HeightNormal + HeightMBox * -IfMBoxVisible
         End If
         If CalcMode = 3 Then
             Me.Width = WidthScience
@@ -279,7 +279,7 @@ Partial Public Class Main
                     Exit Sub
                 End If
             Next
-            niu = Strings.Left(niu, a - 1 - Len(c)) & CStr(d) & Mid(niu, a + 1)
+            niu = Strings.Left(niu, a - 1 - Len(c)) & d & Mid(niu, a + 1)
         Loop
         ' Ans must be replaced before A, or the A in Ans would become Memory(0). Replace is
         ' case-sensitive, so the lowercase forms are handled on their own. Numbers inserted

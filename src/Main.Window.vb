@@ -528,12 +528,9 @@ Partial Public Class Main
             Exit Sub
         End If
         Clipboard.Clear()
-        Dim s As String
-        s = TextAnswer.Text
         ' The "=" is stripped so only the number reaches the clipboard. The copy goes through the
         ' TT text box.
-        s = s.Replace("=", "")
-        TT.Text = s
+        TT.Text = TextAnswer.Text.Replace("=", "")
         TT.SelectAll()
         TT.Copy()
         ' This keeps the answer text as it was, "=" included, before the status mark is appended

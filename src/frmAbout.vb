@@ -38,7 +38,6 @@ Public Class frmAbout
     End Sub
 
     Private Sub CheckBoxTip_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckTip.CheckedChanged
-        Dim s As Boolean = CheckTip.Checked
         Main.IfTipHelp = CheckTip.Checked
         My.Settings.IfTipHelp = Main.IfTipHelp
 
