@@ -58,9 +58,9 @@ Partial Public Class Main
     ''' </summary>
     Private Sub DealPics() '处理图片
 
-        Dim BMPNow As Bitmap = My.Resources.Res.B2, i As Integer
+        Dim BMPNow As Bitmap = My.Resources.Res.b2, i As Integer
         For i = 0 To 3
-            ' Frame i starts at x = i * 34, so frame 3 begins at x = 102. B2 must therefore be at
+            ' Frame i starts at x = i * 34, so frame 3 begins at x = 102. b2 must therefore be at
             ' least 136 pixels wide and 27 high, or Clone fails.
             ButtonBitmap(i) = BMPNow.Clone(New Rectangle(i * 34, 0, 34, 27), System.Drawing.Imaging.PixelFormat.DontCare)
         Next
@@ -75,7 +75,7 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Gives each button its skin by colour: green, yellow or red images from resources, or the
-    ''' first small frame cut from B2.
+    ''' first small frame cut from b2.
     ''' </summary>
     Private Sub LoadPics() '加载皮肤图片
 
@@ -135,7 +135,7 @@ Partial Public Class Main
 
         ButtonDot.BackgroundImage = My.Resources.Res.b2green
 
-        Button13.BackgroundImage = My.Resources.Res.B2yellow
+        Button13.BackgroundImage = My.Resources.Res.b2yellow
 
         ButtonBack.BackgroundImage = My.Resources.Res.b2red
 
@@ -167,7 +167,7 @@ Partial Public Class Main
         btnHisDel.Pic1 = My.Resources.Res.HisDel1
         btnHisDel.Pic2 = My.Resources.Res.HisDel2
 
-        Buttonkr.BackgroundImage = My.Resources.Res.B2red
+        Buttonkr.BackgroundImage = My.Resources.Res.b2red
         ButtonS1.BackgroundImage = My.Resources.Res.b2yellow
         ButtonS2.BackgroundImage = My.Resources.Res.b2yellow
 
