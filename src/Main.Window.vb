@@ -502,12 +502,9 @@ Partial Public Class Main
 
     Private Sub CopyAnswer_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMenu.MouseHover, btnMemory.MouseHover, btnFormula.MouseHover, btnVariable.MouseHover, CopyAnswer.MouseHover
         If IfTipHelp = True Then
-            If IfTipHelp = True Then
-                ' The tip text comes from the control's Tag. It shows above the control, 2.7 times
-                ' its height up, for 1000 ms.
-                Tip.Show(sender.tag, sender, 0, -2.7 * sender.height, 1000)
-            End If
-
+            ' The tip text comes from the control's Tag. It shows above the control, 2.7 times its
+            ' height up, for 1000 ms.
+            Tip.Show(sender.tag, sender, 0, -2.7 * sender.height, 1000)
         End If
     End Sub
 
